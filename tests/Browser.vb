@@ -1,0 +1,50 @@
+Imports OpenQA.Selenium.Chrome
+
+''' <summary>Headless Debian Chromium on the page that the start command serves.</summary>
+Public Class Browser
+    Implements IDisposable
+
+    Public Shared ReadOnly Address As String =
+        If(Environment.GetEnvironmentVariable("PAGE_ADDRESS"), "http://127.0.0.1:8080/admin/passwordgenerator/edit.aspx")
+
+    Public ReadOnly Driver As IWebDriver
+
+    Public Sub New()
+        Dim options As New ChromeOptions() With {.BinaryLocation = "/usr/bin/chromium"}
+        options.AddArguments("--headless", "--no-sandbox", "--disable-gpu", "--disable-quic", "--no-first-run",
+                             "--disable-background-networking", "--disable-component-update", "--disable-sync")
+        Driver = New ChromeDriver(ChromeDriverService.CreateDefaultService("/usr/bin", "chromedriver"), options)
+        Driver.Manage().Timeouts().ImplicitWait = TimeSpan.FromSeconds(5)
+    End Sub
+
+    Public Sub Open(Optional query As String = "?PasswordGeneratorID=1")
+        Driver.Navigate().GoToUrl(Address & query)
+    End Sub
+
+    Public Function Field(id As String) As IWebElement
+        Return Driver.FindElement(By.Id(id))
+    End Function
+
+    ''' <summary>Clicks a control that posts back and waits until the page has been replaced.</summary>
+    Public Sub PostBack(id As String)
+        Dim oldPage = Driver.FindElement(By.TagName("html"))
+        Field(id).Click()
+        Dim deadline = DateTime.Now.AddSeconds(30)
+        Do While DateTime.Now < deadline
+            Try
+                Dim unused = oldPage.Enabled
+            Catch ex As StaleElementReferenceException
+                Exit Do
+            End Try
+            Threading.Thread.Sleep(100)
+        Loop
+    End Sub
+
+    Public Sub ShowTab(text As String)
+        Driver.FindElement(By.LinkText(text)).Click()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Driver.Quit()
+    End Sub
+End Class

@@ -1,0 +1,42 @@
+Public Class PageTests
+    Implements IClassFixture(Of Browser)
+
+    Private ReadOnly browser As Browser
+
+    Public Sub New(browser As Browser)
+        Me.browser = browser
+    End Sub
+
+    <Fact>
+    Public Sub OpensWithHeadingAndFourTabs()
+        browser.Open()
+        Assert.Contains("Edit Password Generator Policy", browser.Driver.FindElement(By.ClassName("title")).Text)
+        Dim tabs = browser.Field("RadTabStrip1").FindElements(By.TagName("a")).Select(Function(link) link.Text)
+        Assert.Equal({"Passwords Generator Details", "Generate Passwords", "Alphanumerics & Special Characters", "Word Phrases"}, tabs)
+    End Sub
+
+    <Fact>
+    Public Sub ClickingATabShowsOnlyItsFields()
+        browser.Open()
+        Dim fieldOfTab As New Dictionary(Of String, String) From {
+            {"Generate Passwords", "NoPasswords"}, {"Alphanumerics & Special Characters", "MinLength"},
+            {"Word Phrases", "NumberOfWords"}, {"Passwords Generator Details", "GeneratorName"}}
+        For Each tabText In fieldOfTab.Keys
+            browser.ShowTab(tabText)
+            For Each other In fieldOfTab
+                Assert.Equal(other.Key = tabText, browser.Field(other.Value).Displayed)
+            Next
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub TabInViewAndMarkupCharactersSurviveAPostback()
+        browser.Open()
+        browser.ShowTab("Alphanumerics & Special Characters")
+        browser.Field("SpecialChars").Clear()
+        browser.Field("SpecialChars").SendKeys("<>&#")
+        browser.PostBack("IncludeAlphaSpecial")
+        Assert.True(browser.Field("MinLength").Displayed)
+        Assert.Equal("<>&#", browser.Field("SpecialChars").GetAttribute("value"))
+    End Sub
+End Class
