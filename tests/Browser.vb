@@ -25,10 +25,17 @@ Public Class Browser
         Return Driver.FindElement(By.Id(id))
     End Function
 
-    ''' <summary>Clicks a control that posts back and waits until the page has been replaced.</summary>
-    Public Sub PostBack(id As String)
+    ''' <summary>
+    ''' Clicks a control that posts back, or with checkless posts the form as from that control without
+    ''' the browser's checks, and waits until the page has been replaced.
+    ''' </summary>
+    Public Sub PostBack(id As String, Optional checkless As Boolean = False)
         Dim oldPage = Driver.FindElement(By.TagName("html"))
-        Field(id).Click()
+        If checkless Then
+            DirectCast(Driver, IJavaScriptExecutor).ExecuteScript("theForm.__EVENTTARGET.value = arguments[0]; theForm.submit();", id)
+        Else
+            Field(id).Click()
+        End If
         Dim deadline = DateTime.Now.AddSeconds(30)
         Do While DateTime.Now < deadline
             Try
@@ -40,11 +47,39 @@ Public Class Browser
         Loop
     End Sub
 
+    Public Function Value(id As String) As String
+        Return Field(id).GetAttribute("value")
+    End Function
+
+    Public Function Ticked(id As String) As Boolean
+        Return Field(id).Selected
+    End Function
+
+    Public Sub Tick(id As String, wanted As Boolean)
+        If Ticked(id) <> wanted Then Field(id).Click()
+    End Sub
+
+    Public Sub Type(id As String, text As String)
+        Field(id).Clear()
+        Field(id).SendKeys(text)
+    End Sub
+
     Public Sub ShowTab(text As String)
         Driver.FindElement(By.LinkText(text)).Click()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Driver.Quit()
+    End Sub
+End Class
+
+''' <summary>Tests that share one browser.</summary>
+Public MustInherit Class BrowserTests
+    Implements IClassFixture(Of Browser)
+
+    Protected ReadOnly browser As Browser
+
+    Protected Sub New(browser As Browser)
+        Me.browser = browser
     End Sub
 End Class

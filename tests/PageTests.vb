@@ -1,10 +1,8 @@
 Public Class PageTests
-    Implements IClassFixture(Of Browser)
-
-    Private ReadOnly browser As Browser
+    Inherits BrowserTests
 
     Public Sub New(browser As Browser)
-        Me.browser = browser
+        MyBase.New(browser)
     End Sub
 
     <Fact>
