@@ -34,7 +34,7 @@ Public Class Browser
         If checkless Then
             DirectCast(Driver, IJavaScriptExecutor).ExecuteScript("theForm.__EVENTTARGET.value = arguments[0]; theForm.submit();", id)
         Else
-            Field(id).Click()
+            DirectCast(Driver, IJavaScriptExecutor).ExecuteScript("arguments[0].click();", Field(id))
         End If
         Dim deadline = DateTime.Now.AddSeconds(30)
         Do While DateTime.Now < deadline

@@ -102,7 +102,7 @@ Namespace Telerik.Web.UI
         Implements IPostBackDataHandler
 
         Private Const SelectScript As String =
-            "<style>a.rtsLink { display: inline-block; padding: 4px 12px; border: 1px solid #999; text-decoration: none; }" &
+            "<style>a.rtsLink { display: inline-block; padding: 4px 10px; border: 1px solid #999; text-decoration: none; }" &
             " a.rtsSelected { font-weight: bold; background: #ddd; }</style>" & vbCrLf &
             "<script type=""text/javascript"">" & vbCrLf &
             "function RadTabStrip_Select(link, multiPageId, index) {" & vbCrLf &
