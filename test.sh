@@ -8,6 +8,7 @@ setsid ./start.sh &
 trap 'kill -- -$! 2>/dev/null; rm -f "$DATABASE"' EXIT
 for _ in $(seq 60); do
     curl -sf -o /dev/null "$PAGE_ADDRESS?PasswordGeneratorID=1" && break
+    kill -0 $! 2>/dev/null || exit 1
     sleep 2
 done
 dotnet test tests

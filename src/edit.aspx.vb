@@ -14,6 +14,7 @@ Partial Class admin_passwordgenerator_edit
     Private Shared ReadOnly Phonetic As String() = {"alpha", "bravo", "charlie", "delta", "echo", "foxtrot", "golf", "hotel", "india",
         "juliett", "kilo", "lima", "mike", "november", "oscar", "papa", "quebec", "romeo", "sierra", "tango", "uniform", "victor",
         "whiskey", "xray", "yankee", "zulu"}
+    Private Shared ReadOnly WordList As String() = IO.File.ReadAllLines(Web.Hosting.HostingEnvironment.MapPath("~/App_Data/words.txt"))
     Private Shared ReadOnly DigitNames As String() = {"zero", "one", "two", "three", "four", "five", "six", "seven", "eight", "nine"}
     Private Shared ReadOnly CharacterNames As New Dictionary(Of Char, String) From {
         {"-"c, "dash"}, {"#"c, "hash"}, {"$"c, "dollar"}, {"!"c, "exclamation"}, {"@"c, "at"}, {"%"c, "percent"}, {"^"c, "caret"},
@@ -173,7 +174,7 @@ Partial Class admin_passwordgenerator_edit
     ''' <summary>NumberOfWords words no longer than MaxWordLength from the site's word list, separated as SeparateWords says.</summary>
     Private Function WordPhrase() As String
         Dim maximum = Val(MaxWordLength.Text)
-        Dim words = IO.File.ReadAllLines(Server.MapPath("~/App_Data/words.txt")).Where(Function(word) word.Length <= maximum).ToArray()
+        Dim words = WordList.Where(Function(word) word.Length <= maximum).ToArray()
         Dim separator = If(SeparateWords.SelectedValue = "D", "-", If(SeparateWords.SelectedValue = "S", " ", ""))
         Return String.Join(separator, Enumerable.Range(0, CInt(Val(NumberOfWords.Text))).Select(Function(index) words(Random.Next(words.Length))))
     End Function
