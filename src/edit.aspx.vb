@@ -93,7 +93,7 @@ Partial Class admin_passwordgenerator_edit
         Dim fields = PolicyFields()
         Using command = OpenPolicyCommand("UPDATE PasswordGenerators SET " &
                 String.Join(", ", fields.Select(Function(field) field.ID & " = @" & field.ID)) &
-                " WHERE PasswordGeneratorID = @PasswordGeneratorID")
+                " WHERE PasswordGeneratorID = @PasswordGeneratorID"), connection = command.Connection
             For Each field In fields
                 If TypeOf field Is CheckBox Then
                     command.Parameters.AddWithValue("@" & field.ID, DirectCast(field, CheckBox).Checked)
@@ -104,7 +104,6 @@ Partial Class admin_passwordgenerator_edit
                 End If
             Next
             command.ExecuteNonQuery()
-            command.Connection.Close()
         End Using
         Response.Redirect(Request.RawUrl)
     End Sub
