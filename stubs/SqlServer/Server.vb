@@ -241,6 +241,17 @@ Module Server
         End If
     End Sub
 
+    ''' <summary>The TYPE_INFO of a fixed-length column (bit, int, bigint or float) after its declared type; Nothing for nvarchar.</summary>
+    Private Function FixedTypeInfo(code As TypeCode) As Byte()
+        Select Case code
+            Case TypeCode.Boolean : Return {&H68, 1}
+            Case TypeCode.Byte, TypeCode.Int16, TypeCode.Int32 : Return {&H26, 4}
+            Case TypeCode.Int64 : Return {&H26, 8}
+            Case TypeCode.Single, TypeCode.Double, TypeCode.Decimal : Return {&H6D, 8}
+            Case Else : Return Nothing
+        End Select
+    End Function
+
     ''' <summary>COLMETADATA: each column as bit, int, bigint, float or nvarchar after its declared type.</summary>
     Private Sub WriteColumns(reply As BinaryWriter, reader As SqliteDataReader)
         reply.Write(CByte(&H81))
@@ -248,46 +259,44 @@ Module Server
         For column = 0 To reader.FieldCount - 1
             reply.Write(0)
             reply.Write(CUShort(1))
-            Select Case Type.GetTypeCode(reader.GetFieldType(column))
-                Case TypeCode.Boolean : reply.Write({CByte(&H68), CByte(1)})
-                Case TypeCode.Byte, TypeCode.Int16, TypeCode.Int32 : reply.Write({CByte(&H26), CByte(4)})
-                Case TypeCode.Int64 : reply.Write({CByte(&H26), CByte(8)})
-                Case TypeCode.Single, TypeCode.Double, TypeCode.Decimal : reply.Write({CByte(&H6D), CByte(8)})
-                Case Else
-                    reply.Write(CByte(&HE7))
-                    reply.Write(CUShort(8000))
-                    reply.Write(Collation)
-            End Select
+            Dim fixedType = FixedTypeInfo(Type.GetTypeCode(reader.GetFieldType(column)))
+            If fixedType IsNot Nothing Then
+                reply.Write(fixedType)
+            Else
+                reply.Write(CByte(&HE7))
+                reply.Write(CUShort(8000))
+                reply.Write(Collation)
+            End If
             WriteText(reply, reader.GetName(column))
         Next
     End Sub
 
+    ''' <summary>ROW: each value after its length, a null as a zero length (0xFFFF for nvarchar).</summary>
     Private Sub WriteRow(reply As BinaryWriter, reader As SqliteDataReader)
         reply.Write(CByte(&HD1))
         For column = 0 To reader.FieldCount - 1
             Dim value = reader.GetValue(column)
             Dim code = Type.GetTypeCode(reader.GetFieldType(column))
-            Dim isText = Not {TypeCode.Boolean, TypeCode.Byte, TypeCode.Int16, TypeCode.Int32, TypeCode.Int64, TypeCode.Single, TypeCode.Double, TypeCode.Decimal}.Contains(code)
-            If value Is DBNull.Value Then
-                If isText Then reply.Write(UShort.MaxValue) Else reply.Write(CByte(0))
-                Continue For
-            End If
-            Select Case code
-                Case TypeCode.Boolean : reply.Write({CByte(1), If(Convert.ToBoolean(value), CByte(1), CByte(0))})
-                Case TypeCode.Byte, TypeCode.Int16, TypeCode.Int32
-                    reply.Write(CByte(4))
-                    reply.Write(Convert.ToInt32(value))
-                Case TypeCode.Int64
-                    reply.Write(CByte(8))
-                    reply.Write(Convert.ToInt64(value))
-                Case TypeCode.Single, TypeCode.Double, TypeCode.Decimal
-                    reply.Write(CByte(8))
-                    reply.Write(Convert.ToDouble(value))
-                Case Else
+            Dim fixedType = FixedTypeInfo(code)
+            If fixedType Is Nothing Then
+                If value Is DBNull.Value Then
+                    reply.Write(UShort.MaxValue)
+                Else
                     Dim bytes = Encoding.Unicode.GetBytes(Convert.ToString(value, Globalization.CultureInfo.InvariantCulture))
                     reply.Write(CUShort(bytes.Length))
                     reply.Write(bytes)
-            End Select
+                End If
+            ElseIf value Is DBNull.Value Then
+                reply.Write(CByte(0))
+            Else
+                reply.Write(fixedType(1))
+                Select Case code
+                    Case TypeCode.Boolean : reply.Write(If(Convert.ToBoolean(value), CByte(1), CByte(0)))
+                    Case TypeCode.Int64 : reply.Write(Convert.ToInt64(value))
+                    Case TypeCode.Single, TypeCode.Double, TypeCode.Decimal : reply.Write(Convert.ToDouble(value))
+                    Case Else : reply.Write(Convert.ToInt32(value))
+                End Select
+            End If
         Next
     End Sub
 
