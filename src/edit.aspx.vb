@@ -65,9 +65,9 @@ Partial Class admin_passwordgenerator_edit
 
     Private Function OpenPolicyCommand(sql As String) As SqlCommand
         Dim connection As New SqlConnection(WebConfigurationManager.ConnectionStrings("PasswordGenerators").ConnectionString)
-        connection.Open()
         Dim command As New SqlCommand(sql, connection)
         command.Parameters.AddWithValue("@PasswordGeneratorID", CInt(Request.QueryString("PasswordGeneratorID")))
+        connection.Open()
         Return command
     End Function
 
@@ -85,7 +85,7 @@ Partial Class admin_passwordgenerator_edit
                 End If
             Next
         End Using
-        GeneratorLabel.Text = GeneratorName.Text
+        GeneratorLabel.Text = Server.HtmlEncode(GeneratorName.Text)
     End Sub
 
     Private Sub SaveButton_Click(sender As Object, e As EventArgs) Handles SaveButton.Click
@@ -122,25 +122,29 @@ Partial Class admin_passwordgenerator_edit
         Dim passwords As New List(Of String)()
         Dim count As Integer
         If Not Integer.TryParse(NoPasswords.Text, count) Then Return passwords
-        For index = 1 To count
-            Dim password = ""
-            If IncludeAlphaSpecial.Checked Then password = If(GeneratePattern.Checked, FromPattern(), AlphaSpecial())
-            If IncludeWordPhrases.Checked Then
-                Dim words = WordPhrase()
-                Select Case PrefixAppend.SelectedValue
-                    Case "P" : password = words & password
-                    Case "A" : password &= words
-                    Case "I" : password = password.Insert(If(password.Length < 2, password.Length, Random.Next(1, password.Length)), words)
-                End Select
-            End If
-            passwords.Add(password)
-        Next
+        ' One Random serves every request, and it is not safe for two threads at once.
+        SyncLock Random
+            For index = 1 To count
+                Dim password = ""
+                If IncludeAlphaSpecial.Checked Then password = If(GeneratePattern.Checked, FromPattern(), AlphaSpecial())
+                If IncludeWordPhrases.Checked Then
+                    Dim words = WordPhrase()
+                    Select Case PrefixAppend.SelectedValue
+                        Case "P" : password = words & password
+                        Case "A" : password &= words
+                        Case "I" : password = password.Insert(If(password.Length < 2, password.Length, Random.Next(1, password.Length)), words)
+                    End Select
+                End If
+                passwords.Add(password)
+            Next
+        End SyncLock
         Return passwords
     End Function
 
-    ''' <summary>A random length from MinLength to MaxLength, drawn from the ticked classes.</summary>
+    ''' <summary>A random length from MinLength to MaxLength (MinLength when MaxLength is below it), drawn from the ticked classes.</summary>
     Private Function AlphaSpecial() As String
-        Dim length = Random.Next(CInt(Val(MinLength.Text)), CInt(Val(MaxLength.Text)) + 1)
+        Dim minimum = CInt(Val(MinLength.Text))
+        Dim length = Random.Next(minimum, Math.Max(minimum, CInt(Val(MaxLength.Text))) + 1)
         Dim alphanumerics = Allowed(If(LowerCaseChars.Checked, LowerCase, "") & If(UpperCaseChars.Checked, UpperCase, "") & If(NumberChars.Checked, Digits, ""))
         Dim specials = Allowed(If(IncludeSpecialChars.Checked, SpecialChars.Text, "") & If(IncludeBrackets.Checked, BracketChars.Text, ""))
         Dim password = ""
@@ -170,12 +174,12 @@ Partial Class admin_passwordgenerator_edit
         Return If(pool = "", "", pool(Random.Next(pool.Length)).ToString())
     End Function
 
-    ''' <summary>NumberOfWords words no longer than MaxWordLength from the site's word list, separated as SeparateWords says.</summary>
+    ''' <summary>NumberOfWords words no longer than MaxWordLength from the site's word list, separated as SeparateWords says; none when no word is that short.</summary>
     Private Function WordPhrase() As String
         Dim maximum = Val(MaxWordLength.Text)
         Dim words = WordList.Where(Function(word) word.Length <= maximum).ToArray()
         Dim separator = If(SeparateWords.SelectedValue = "D", "-", If(SeparateWords.SelectedValue = "S", " ", ""))
-        Return String.Join(separator, Enumerable.Range(0, CInt(Val(NumberOfWords.Text))).Select(Function(index) words(Random.Next(words.Length))))
+        Return String.Join(separator, Enumerable.Range(0, If(words.Length = 0, 0, CInt(Val(NumberOfWords.Text)))).Select(Function(index) words(Random.Next(words.Length))))
     End Function
 
     Private Shared Function Spell(character As Char) As String

@@ -74,6 +74,7 @@ Public Class GenerateTests
     <Fact>
     Public Sub LengthStaysWithinMinAndMax()
         AllMatch("^.{5,7}$", Generate("MinLength=5;MaxLength=7"))
+        AllMatch("^.{7}$", Generate("MinLength=7;MaxLength=5"))
     End Sub
 
     <Fact>
@@ -111,6 +112,7 @@ Public Class GenerateTests
         AllMatch("^[2-9]{8,12}[a-z]{1,5} [a-z]{1,5}$", Generate(Digits & "PrefixAppend_1=true;SeparateWords_1=true"))
         AllMatch("^[2-9]+[a-z]{2,10}[2-9]+$", Generate(Digits & "PrefixAppend_2=true;SeparateWords_2=true"))
         AllMatch("^[a-z]{1,5}-[a-z]{1,5}$", Generate("IncludeAlphaSpecial=false;" & Digits & "SeparateWords_0=true"))
+        AllMatch("^[2-9]{8,12}$", Generate(Digits & "MaxWordLength=0"))
     End Sub
 
     <Fact>

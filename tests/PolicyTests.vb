@@ -20,7 +20,7 @@ Public Class PolicyTests
     <Fact>
     Public Sub SaveStoresTheChangedFields()
         browser.Open("?PasswordGeneratorID=2")
-        browser.Type("GeneratorName", "Renamed & saved")
+        browser.Type("GeneratorName", "Renamed & <saved>")
         browser.ShowTab("Alphanumerics & Special Characters")
         If Not browser.Ticked("IncludeAlphaSpecial") Then browser.PostBack("IncludeAlphaSpecial")
         browser.Type("MaxLength", "9")
@@ -33,7 +33,7 @@ Public Class PolicyTests
         browser.PostBack("SaveButton")
 
         browser.Open("?PasswordGeneratorID=2")
-        Assert.Equal("Renamed & saved", browser.Field("GeneratorLabel").Text)
+        Assert.Equal("Renamed & <saved>", browser.Field("GeneratorLabel").Text)
         Assert.Equal({"9", "<>[]"}, {browser.Value("MaxLength"), browser.Value("BracketChars")})
         Assert.Equal({True, False, True}, {browser.Ticked("IncludeAlphaSpecial"), browser.Ticked("IncludeAmbiguousChars"), browser.Ticked("SeparateWords_2")})
     End Sub
