@@ -31,10 +31,9 @@ Public Class PageTests
     Public Sub TabInViewAndMarkupCharactersSurviveAPostback()
         browser.Open()
         browser.ShowTab("Alphanumerics & Special Characters")
-        browser.Field("SpecialChars").Clear()
-        browser.Field("SpecialChars").SendKeys("<>&#")
+        browser.Type("SpecialChars", "<>&#")
         browser.PostBack("IncludeAlphaSpecial")
         Assert.True(browser.Field("MinLength").Displayed)
-        Assert.Equal("<>&#", browser.Field("SpecialChars").GetAttribute("value"))
+        Assert.Equal("<>&#", browser.Value("SpecialChars"))
     End Sub
 End Class
